@@ -11,6 +11,7 @@ Public Class Form1
         Dim client As WebClient = New WebClient()
         AddHandler client.DownloadProgressChanged, AddressOf client_ProgressChanged
         AddHandler client.DownloadFileCompleted, AddressOf client_DownloadCompleted
+        My.Computer.FileSystem.CreateDirectory("C:\dravovel_pro")
         client.DownloadFileAsync(New Uri("http://www.labdownloads.example/dw2/EQA_cyto2.exe"), "C:\dravovel_pro\EQA_cyto2.exe")
         btnStartDownload.Text = "Download in Progress"
         btnStartDownload.Enabled = False

@@ -21,7 +21,6 @@ Public Class ProgramTests
 
     <Fact>
     Public Sub DownloadFetchesTheFileStartsItAndCloses()
-        Directory.CreateDirectory("C:/dravovel_pro")
         Dim main As aldetec.Form1
         Dim saved = dup(1)
         Using output As New FileStream("stdout.txt", FileMode.Create)
@@ -36,7 +35,8 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub DownloadWithoutItsFolderFails()
+    Public Sub DownloadThatCannotBeSavedFails()
+        Directory.CreateDirectory("C:/dravovel_pro/EQA_cyto2.exe")
         Dim main = RunProgram(Function(form) form.btnStartDownload)
         Assert.Equal("Start Download", main.btnStartDownload.Text)
         Assert.True(closedByTest)
