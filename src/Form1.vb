@@ -18,12 +18,12 @@ Public Class Form1
     End Sub
 
     Private Sub client_ProgressChanged(sender As Object, e As DownloadProgressChangedEventArgs)
-        Dim bytesINs = Double.Parse(e.BytesReceived.ToString())
+        Dim bytesIn = Double.Parse(e.BytesReceived.ToString())
         Dim totalBytes = Double.Parse(e.TotalBytesToReceive.ToString())
         If totalBytes <= 0 Then
             Return
         End If
-        Dim percentage = bytesINs / totalBytes * 100
+        Dim percentage = bytesIn / totalBytes * 100
         progressBar.Value = Integer.Parse(Math.Truncate(percentage).ToString())
     End Sub
 
