@@ -18,13 +18,13 @@ Public Class Form1
     End Sub
 
     Private Sub client_ProgressChanged(sender As Object, e As DownloadProgressChangedEventArgs)
-        Dim bytesIn = Double.Parse(e.BytesReceived.ToString())
-        Dim totalBytes = Double.Parse(e.TotalBytesToReceive.ToString())
+        Dim bytesIn = e.BytesReceived
+        Dim totalBytes = e.TotalBytesToReceive
         If totalBytes <= 0 Then
             Return
         End If
         Dim percentage = bytesIn / totalBytes * 100
-        progressBar.Value = Integer.Parse(Math.Truncate(percentage).ToString())
+        progressBar.Value = CInt(Math.Truncate(percentage))
     End Sub
 
     Private Sub client_DownloadCompleted(sender As Object, e As AsyncCompletedEventArgs)
